@@ -286,11 +286,11 @@ RollBack:
             If File = "" Then
                 File = "{Folder Only}"
             End If
-            My.Computer.Registry.ClassesRoot.CreateSubKey("Ticp\Lock\" & NewFileId)
-            My.Computer.Registry.SetValue("HKEY_Classes_Root\Ticp\Lock\" & NewFileId, "Folder", Folder)
-            My.Computer.Registry.SetValue("HKEY_Classes_Root\Ticp\Lock\" & NewFileId, "OrigAtt", OriginalAttributes)
-            My.Computer.Registry.SetValue("HKEY_Classes_Root\Ticp\Lock\" & NewFileId, "File", File)
-            My.Computer.Registry.SetValue("HKEY_Classes_Root\Ticp\Lock\" & NewFileId, "Password", Pswd)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("Draritra\Lock\" & NewFileId)
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Draritra\Lock\" & NewFileId, "Folder", Folder)
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Draritra\Lock\" & NewFileId, "OrigAtt", OriginalAttributes)
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Draritra\Lock\" & NewFileId, "File", File)
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Draritra\Lock\" & NewFileId, "Password", Pswd)
 
             Return True
         Catch ex As Exception
