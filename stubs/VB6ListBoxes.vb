@@ -1,7 +1,7 @@
 ' Stand-in for the VB6 DriveListBox, DirListBox and FileListBox of
 ' Microsoft.VisualBasic.Compatibility, which is not on this machine. A drive is a folder named
 ' like "C:" in the folder the program is started from; paths are written the Windows way
-' ("C:\Folder") and read through System.IO with MONO_IOMAP=all.
+' ("C:\Folder") and read through System.IO with each \ as /.
 
 Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
@@ -49,7 +49,7 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
             Set(ByVal value As String)
                 value = UCase(Strings.Left(value, 1)) & Mid(value, 2)
                 If Len(value) > 3 AndAlso value.EndsWith("\") Then value = Strings.Left(value, Len(value) - 1)
-                Dim Children() As String = IO.Directory.GetDirectories(value)
+                Dim Children() As String = IO.Directory.GetDirectories(value.Replace("\", "/"))
                 _Path = value
                 Folders.Clear()
                 Items.Clear()
@@ -60,7 +60,7 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
                 Next
                 Array.Sort(Children, StringComparer.OrdinalIgnoreCase)
                 For Each Child As String In Children
-                    Dim Name As String = Mid(Child, InStrRev(Child.Replace("/", "\"), "\") + 1)
+                    Dim Name As String = IO.Path.GetFileName(Child)
                     Folders.Add(value.TrimEnd("\"c) & "\" & Name)
                     Items.Add(Space(Parts.Length * 2) & Name)
                 Next
@@ -99,20 +99,21 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
             End Get
             Set(ByVal value As String)
                 _Pattern = value
-                If _Path <> "" Then Refresh()
+                Refresh()
             End Set
         End Property
 
         Public Overrides Sub Refresh()
+            MyBase.Refresh()
+            If _Path = "" Then Exit Sub
             Items.Clear()
-            Dim Files() As String = IO.Directory.GetFiles(_Path, _Pattern)
+            Dim Files() As String = IO.Directory.GetFiles(_Path.Replace("\", "/"), _Pattern)
             Array.Sort(Files, StringComparer.OrdinalIgnoreCase)
             For Each File As String In Files
                 If (IO.File.GetAttributes(File) And (IO.FileAttributes.Hidden Or IO.FileAttributes.System)) = 0 Then
-                    Items.Add(Mid(File, InStrRev(File.Replace("/", "\"), "\") + 1))
+                    Items.Add(IO.Path.GetFileName(File))
                 End If
             Next
-            MyBase.Refresh()
         End Sub
     End Class
 End Namespace
