@@ -1,24 +1,24 @@
 ' Stand-in for the Scripting.FileSystemObject COM class (scrrun.dll), which there is no COM to
 ' make here. CreateObject("Scripting.FileSystemObject") makes this class of the program, as its
 ' full name fits. Only GetFolder, GetFile and their Attributes are here, read and set through
-' System.IO.
+' System.IO with each \ of a Windows path as /, so "C:\Folder" is the folder C:/Folder here.
 
 Namespace Global.Scripting
 
     Public Class FileSystemObject
 
         Public Function GetFolder(ByVal FolderPath As String) As FileSystemItem
-            If (IO.File.GetAttributes(FolderPath) And IO.FileAttributes.Directory) = 0 Then
+            If (IO.File.GetAttributes(FolderPath.Replace("\", "/")) And IO.FileAttributes.Directory) = 0 Then
                 Throw New IO.DirectoryNotFoundException("Path not found")
             End If
-            Return New FileSystemItem(FolderPath)
+            Return New FileSystemItem(FolderPath.Replace("\", "/"))
         End Function
 
         Public Function GetFile(ByVal FilePath As String) As FileSystemItem
-            If (IO.File.GetAttributes(FilePath) And IO.FileAttributes.Directory) <> 0 Then
+            If (IO.File.GetAttributes(FilePath.Replace("\", "/")) And IO.FileAttributes.Directory) <> 0 Then
                 Throw New IO.FileNotFoundException("File not found")
             End If
-            Return New FileSystemItem(FilePath)
+            Return New FileSystemItem(FilePath.Replace("\", "/"))
         End Function
     End Class
 
