@@ -8,3 +8,4 @@
 <Assembly: Global.System.Reflection.AssemblyCopyright("Copyright © QwikSecure")>
 <Assembly: Global.System.Reflection.AssemblyVersion("1.0.0.0")>
 <Assembly: Global.System.Reflection.AssemblyFileVersion("1.0.0.0")>
+<Assembly: Global.System.Runtime.CompilerServices.InternalsVisibleTo("QwikSecure.Tests")>
