@@ -17,10 +17,11 @@ Public MustInherit Class ProgramTest
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", IO.Path.Combine(Environment.CurrentDirectory, "registry"))
         Dim Stubs As String = IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, "../../../../../stubs"))
         Environment.SetEnvironmentVariable("PATH", Stubs & ":" & Environment.GetEnvironmentVariable("PATH"))
-        IO.Directory.CreateDirectory("C:")
+        IO.Directory.CreateDirectory(Drive)
         Process.Start("ln", "-sfn C: c:").WaitForExit()
         For Each Skin As String In IO.Directory.GetFiles(Environment.CurrentDirectory, "*.bmp")
-            IO.File.Copy(Skin, Environment.CurrentDirectory & "\" & IO.Path.GetFileName(Skin), True)
+            ' cp, as MONO_IOMAP would read the name with \ back as the skin itself.
+            Process.Start("cp", """" & Skin & """ """ & Environment.CurrentDirectory & "\" & IO.Path.GetFileName(Skin) & """").WaitForExit()
         Next
     End Sub
 
