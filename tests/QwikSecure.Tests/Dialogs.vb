@@ -1,7 +1,7 @@
 ''' <summary>
-''' Answers the modal dialogs (MsgBox, InputBox) that the program opens while a test drives it:
-''' each takes the next answer, a button's caption or the text to type into an InputBox ("OK"
-''' once none are left), and the text of each message box is kept in Messages.
+''' Answers the modal dialogs (MsgBox, InputBox, the file dialog) that the program opens while a
+''' test drives it: each takes the next answer, a button's caption or the text to type into its
+''' box ("OK" once none are left), and the text of each message box is kept in Messages.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
@@ -27,13 +27,21 @@ Public Class Dialogs
             If Text IsNot Nothing Then Messages.Add(CStr(Text.GetValue(Dialog)))
             Dim Answer As String = If(Queue.Count > 0, Queue.Dequeue(), "OK")
             Dim Controls As List(Of Control) = AllControls(Dialog)
-            For Each Box As TextBox In Controls.OfType(Of TextBox)()
-                Box.Text = Answer
-                Answer = "OK"
-            Next
-            Controls.OfType(Of Button)().First(Function(Button) Button.Text.Replace("&", "") = Answer).PerformClick()
+            Dim Buttons = Controls.OfType(Of Button)()
+            Dim Pick As Button = Buttons.FirstOrDefault(Function(Button) Caption(Button) = Answer)
+            If Pick Is Nothing Then
+                ' Not a caption: typed into the dialog's box, then accepted.
+                Controls.First(Function(Box) TypeOf Box Is TextBox OrElse _
+                    (TypeOf Box Is ComboBox AndAlso CType(Box, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = Answer
+                Pick = Buttons.First(Function(Button) Caption(Button) = "OK" OrElse Caption(Button) = "Open")
+            End If
+            Pick.PerformClick()
         Next
     End Sub
+
+    Private Shared Function Caption(ByVal Button As Button) As String
+        Return Button.Text.Replace("&", "")
+    End Function
 
     Private Shared Function AllControls(ByVal Parent As Control) As List(Of Control)
         Dim Found As New List(Of Control)

@@ -26,7 +26,11 @@ Public MustInherit Class ProgramTest
     End Sub
 
     Protected Sub New()
-        Settings.Reset()
+        ' Each setting back to its default, as on a first start (Mono's Reset reloads the saved ones).
+        For Each Setting As Configuration.SettingsProperty In Settings.Properties
+            Settings(Setting.Name) = If(Setting.DefaultValue Is Nothing, Activator.CreateInstance(Setting.PropertyType), _
+                ComponentModel.TypeDescriptor.GetConverter(Setting.PropertyType).ConvertFromInvariantString(CStr(Setting.DefaultValue)))
+        Next
         Registry.LocalMachine.CreateSubKey(RunKey).Close()
         Registry.ClassesRoot.CreateSubKey(LockKey).Close()
         IO.Directory.CreateDirectory(Drive)
