@@ -221,7 +221,7 @@ Partial Class Preferances
         'ofdPreferances
         '
         Me.ofdPreferances.FileName = "ofdPreferances"
-        Me.ofdPreferances.Filter = """BitMap files (*.bmp)|*.bmp|JPEG files (*.jpg)|*.jpg"""
+        Me.ofdPreferances.Filter = "BitMap files (*.bmp)|*.bmp|JPEG files (*.jpg)|*.jpg"
         '
         'ToolTipPref
         '
