@@ -10,7 +10,9 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
         Public Sub New()
             DropDownStyle = Global.System.Windows.Forms.ComboBoxStyle.DropDownList
-            For Each Folder As String In IO.Directory.GetDirectories(IO.Directory.GetCurrentDirectory())
+            Dim Folders() As String = IO.Directory.GetDirectories(IO.Directory.GetCurrentDirectory())
+            Array.Sort(Folders, StringComparer.OrdinalIgnoreCase)
+            For Each Folder As String In Folders
                 Dim Name As String = LCase(IO.Path.GetFileName(Folder))
                 If Name Like "[a-z]:" AndAlso Not Items.Contains(Name) Then Items.Add(Name)
             Next
@@ -75,7 +77,8 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
     ''' <summary>
     ''' Lists the names of the files in Path that match Pattern, leaving out Hidden and System
-    ''' ones; Refresh lists them again.
+    ''' ones; Refresh lists them again. A Path that can't be listed raises an error and leaves the
+    ''' old one in place, as VB6's "Path not found" does.
     ''' </summary>
     Public Class FileListBox
         Inherits Global.System.Windows.Forms.ListBox
@@ -88,6 +91,7 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
                 Return _Path
             End Get
             Set(ByVal value As String)
+                IO.Directory.GetFiles(value.Replace("\", "/"), _Pattern)
                 _Path = value
                 Refresh()
             End Set
