@@ -91,19 +91,28 @@ Public Class HideTests
 
     <Fact>
     Public Sub PickingADriveChecksItsType()
-        MakeItem("Docs")
-        Dim Missing As String = IO.Path.Combine(Environment.CurrentDirectory, "D:")
-        IO.Directory.CreateDirectory(Missing)
+        Dim Music As String = IO.Path.Combine(MakeDrive("D"), "Music")
+        IO.Directory.CreateDirectory(Music)
+        IO.File.WriteAllText(Music & ".txt", "data")
+        Dim Removed As String = MakeDrive("E")
         Dim Screen = OpenHide()
-        IO.Directory.Delete(Missing)
-        Screen.DriveListBoxLock.Drive = "c:"
-        Raise(Screen.DriveListBoxLock, "OnDropDownClosed")
-        Assert.Empty(Answers.Messages)
-        Assert.Contains("  Docs", Screen.DirListBoxLock.Items.Cast(Of String))
+        Assert.Equal({"c:", "d:", "e:"}, Screen.DriveListBoxLock.Items.Cast(Of String))
+        IO.Directory.Delete(Removed)
 
         Screen.DriveListBoxLock.Drive = "d:"
         Raise(Screen.DriveListBoxLock, "OnDropDownClosed")
+        Assert.Empty(Answers.Messages)
+        Assert.Equal("d:\", Screen.lblPathDesc.Text)
+        Assert.Contains("  Music", Screen.DirListBoxLock.Items.Cast(Of String))
+        Assert.Equal({"Music.txt"}, Screen.FileListBoxLock.Items.Cast(Of String))
+
+        Screen.DriveListBoxLock.Drive = "e:"
+        Raise(Screen.DriveListBoxLock, "OnDropDownClosed")
+        Assert.Equal(2, Answers.Messages.Count)
+        Assert.StartsWith("This Is An Unrecognizable Drive Type.", Answers.Messages(0))
+        Assert.StartsWith("There Are No Folders Or Files On This Drive.", Answers.Messages(1))
         Assert.Equal("c:", Screen.DriveListBoxLock.Drive)
-        Assert.StartsWith("There Are No Folders Or Files On This Drive.", Answers.Messages.Last())
+        Assert.Equal("c:\", Screen.lblPathDesc.Text)
+        Assert.True(Screen.Enabled)
     End Sub
 End Class

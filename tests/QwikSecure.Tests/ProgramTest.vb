@@ -17,8 +17,7 @@ Public MustInherit Class ProgramTest
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", IO.Path.Combine(Environment.CurrentDirectory, "registry"))
         Dim Stubs As String = IO.Path.GetFullPath(IO.Path.Combine(Environment.CurrentDirectory, "../../../../../stubs"))
         Environment.SetEnvironmentVariable("PATH", Stubs & ":" & Environment.GetEnvironmentVariable("PATH"))
-        IO.Directory.CreateDirectory(Drive)
-        Process.Start("ln", "-sfn C: c:").WaitForExit()
+        MakeDrive("C")
         For Each Skin As String In IO.Directory.GetFiles(Environment.CurrentDirectory, "*.bmp")
             ' cp, as MONO_IOMAP would read the name with \ back as the skin itself.
             Process.Start("cp", """" & Skin & """ """ & Environment.CurrentDirectory & "\" & IO.Path.GetFileName(Skin) & """").WaitForExit()
@@ -71,6 +70,14 @@ Public MustInherit Class ProgramTest
         Forms.MainForm.Show()
         Application.DoEvents()
         Return Forms.MainForm
+    End Function
+
+    ''' <summary>Makes drive Letter as the start script lays it out: a folder "D:", linked from "d:".</summary>
+    Protected Shared Function MakeDrive(ByVal Letter As String) As String
+        Dim Folder As String = IO.Path.Combine(Environment.CurrentDirectory, Letter & ":")
+        IO.Directory.CreateDirectory(Folder)
+        Process.Start("ln", "-sfn " & Letter & ": " & LCase(Letter) & ":").WaitForExit()
+        Return Folder
     End Function
 
     ''' <summary>Makes a folder or file under drive C: and gives its Windows path.</summary>
