@@ -42,7 +42,7 @@ Public Class MainForm
         Else
             ' Check to see if we have a password and check it.
             If My.Settings.AppPassword <> "" Then
-                If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> My.Settings.AppPassword Then Exit Sub
+                If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> ReadAppPassword() Then Exit Sub
             End If
 
             ' Close the application.
@@ -55,7 +55,7 @@ Public Class MainForm
 
         ' If we have a password then ask for it and check it.
         If My.Settings.AppPassword <> "" Then
-            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> My.Settings.AppPassword Then Exit Sub
+            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> ReadAppPassword() Then Exit Sub
         End If
 
         ' Show the hide form. And hide this from.
@@ -67,7 +67,7 @@ Public Class MainForm
 
         ' If we have a password then ask for it and check it.
         If My.Settings.AppPassword <> "" Then
-            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> My.Settings.AppPassword Then Exit Sub
+            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> ReadAppPassword() Then Exit Sub
         End If
 
         ' Show the unhide form. And hide this from.
@@ -79,7 +79,7 @@ Public Class MainForm
 
         ' If we have a password then ask for it and check it.
         If My.Settings.AppPassword <> "" Then
-            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> My.Settings.AppPassword Then Exit Sub
+            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> ReadAppPassword() Then Exit Sub
         End If
 
         ' Show the Preferances form.
@@ -130,7 +130,7 @@ Public Class MainForm
 
     Private Sub MenuItemExitQS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemExitQS.Click
         If My.Settings.AppPassword <> "" Then
-            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> My.Settings.AppPassword Then Exit Sub
+            If InputBox("Please Enter Your Password.", "QwikAlarm Password:") <> ReadAppPassword() Then Exit Sub
         End If
         Me.Close()
     End Sub

@@ -187,7 +187,8 @@ Public Class Preferances
 
         ElseIf Not txtPswd.Text = "" Then
 
-            My.Settings.AppPassword = txtPswd.Text
+            ' Stored encrypted for the current user, so the settings file does not show it.
+            My.Settings.AppPassword = Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(txtPswd.Text), Nothing, DataProtectionScope.CurrentUser))
 
         End If
 

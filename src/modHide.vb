@@ -214,7 +214,7 @@ RollBack:
                 Return ""
             End If
         Else
-            SetPassword = My.Settings.AppPassword
+            SetPassword = ReadAppPassword()
         End If
     End Function
 

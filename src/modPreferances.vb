@@ -312,4 +312,17 @@ Module modPreferances
         End Select
     End Function
 
+    ''' <summary>
+    ''' The application password, which Preferances stores encrypted for the current user. A
+    ''' password stored before that, in plain text, is read as it stands.
+    ''' </summary>
+    Public Function ReadAppPassword() As String
+        If My.Settings.AppPassword = "" Then Return ""
+        Try
+            Return System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(My.Settings.AppPassword), Nothing, DataProtectionScope.CurrentUser))
+        Catch
+            Return My.Settings.AppPassword
+        End Try
+    End Function
+
 End Module

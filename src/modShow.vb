@@ -179,7 +179,7 @@ EndofCode:
             StrPass = InputBox("Please Enter A Password.", "Folder Password")
             If StrPass = "" Then Return ""
         Else
-            StrPass = My.Settings.AppPassword
+            StrPass = ReadAppPassword()
         End If
         Return StrPass
 

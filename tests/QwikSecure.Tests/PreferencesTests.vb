@@ -22,7 +22,8 @@ Public Class PreferencesTests
         Screen.CheckBoxNoTips.Checked = True
         Screen.ButtonBack.PerformClick()
         Application.DoEvents()
-        Assert.Equal("secret", Settings.AppPassword)
+        Assert.NotEqual("", Settings.AppPassword)
+        Assert.DoesNotContain("secret", Settings.AppPassword)
         Assert.False(Settings.ToolTips)
         Assert.False(Forms.MainForm.ToolTipMain.Active)
         Assert.True(Forms.MainForm.Visible)
