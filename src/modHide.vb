@@ -172,7 +172,8 @@ Module modHide
         End Select
 
 RollBack:
-        modRollBack.DoRollBack(OrigAttributes, HideItem.lblPathDesc.Text, HideItem.lblFileDesc.Text, MaxFileId)
+        ' Only an item that was saved (MaxFileId set) can have had anything changed to undo.
+        If MaxFileId <> 0 Then modRollBack.DoRollBack(OrigAttributes, HideItem.lblPathDesc.Text, HideItem.lblFileDesc.Text, MaxFileId)
         HideItem.ProgressBarLock.Value = 0
         HideItem.PanelLock.Visible = True
         HideItem.lblHideInstruction.Visible = True

@@ -80,6 +80,8 @@ Public Class HideTests
     <Fact>
     Public Sub NoPasswordHidesNothing()
         MakeItem("Docs")
+        MakeItem("Docs\a.txt", True)
+        IO.File.SetAttributes(IO.Path.Combine(Drive, "Docs/a.txt"), IO.FileAttributes.ReadOnly)
         Dim Screen = OpenHide()
         OpenFolder(Screen, "Docs")
         Answers.Add("Yes", "", "OK")
@@ -87,6 +89,14 @@ Public Class HideTests
         Assert.Equal("A Password Is Required To Protect Folders Or Files.", Answers.Messages(1))
         Assert.Empty(HiddenRows())
         Assert.False(IsReadOnly("Docs"))
+
+        ' A file left unhidden keeps its attributes.
+        Screen.FileListBoxLock.SelectedIndex = Screen.FileListBoxLock.Items.IndexOf("a.txt")
+        Raise(Screen.FileListBoxLock, "OnDoubleClick")
+        Answers.Add("Yes", "", "OK")
+        Screen.ButtonLock.PerformClick()
+        Assert.Equal("A Password Is Required To Protect Folders Or Files.", Answers.Messages.Last())
+        Assert.True(IsReadOnly("Docs\a.txt"))
     End Sub
 
     <Fact>
