@@ -182,24 +182,24 @@ RollBack:
 
     Private Function TestExclusions(ByVal FolderName As String) As Integer
         On Error Resume Next
-        Select Case FolderName
-            Case "C:\WUTemp"
+        Select Case UCase(FolderName)
+            Case "C:\WUTEMP"
                 Return 1
-            Case "C:\Documents and Settings"
+            Case "C:\DOCUMENTS AND SETTINGS"
                 Return 1
         End Select
 
-        If Left(FolderName, 9) = "C:\WUTemp" Then
+        If UCase(Left(FolderName, 9)) = "C:\WUTEMP" Then
             Return 2
-        ElseIf Left(FolderName, 6) = "C:\WIN" Then
+        ElseIf UCase(Left(FolderName, 6)) = "C:\WIN" Then
             Return 2
         ElseIf Left(FolderName, 6) = "C:\Win" Then
             Return 2
-        ElseIf Left(FolderName, 25) = "C:\Documents and Settings" Then
+        ElseIf UCase(Left(FolderName, 25)) = "C:\DOCUMENTS AND SETTINGS" Then
             Return 2
-        ElseIf Left(FolderName, 16) = "C:\Program Files" Then
+        ElseIf UCase(Left(FolderName, 16)) = "C:\PROGRAM FILES" Then
             Return 2
-        ElseIf (InStr(1, FolderName, "QwikSecure") <> 0) Then
+        ElseIf (InStr(1, FolderName, "QwikSecure", CompareMethod.Text) <> 0) Then
             Return 3
         Else
             Return 0
