@@ -78,13 +78,14 @@ Public Class HideItem
                 MsgBox("You Cannot Hide Folders Or Files On A CD-Rom Or DVD." & vbCrLf & vbCrLf & _
                        "Please Choose Another Drive.", MsgBoxStyle.Critical, "Invalid Drive:")
                 DriveListBoxLock.Drive = "C:"
+                Exit Sub
             Case Else
                 MsgBox("This Is An Unrecognizable Drive Type." & vbCrLf & vbCrLf & _
                        "Please Choose Another Drive.", MsgBoxStyle.Critical, "Invalid Drive:")
                 DriveListBoxLock.Drive = "C:"
+                Exit Sub
         End Select
-        ' This tests the drive that was picked, not the C: it may have just been reset to, so a
-        ' refused drive can also get this message.
+        ' Only a drive of an accepted type gets here, to be tested for content.
         If TestForContent(CurrentDrive) = False Then
             MsgBox("There Are No Folders Or Files On This Drive." & vbCrLf & vbCrLf & _
                    "Please Choose Another Drive.", MsgBoxStyle.Critical, "Invalid Drive:")
@@ -92,19 +93,17 @@ Public Class HideItem
         End If
     End Sub
     ''' <summary>
-    ''' Returns True as soon as either listing succeeds, even if it lists nothing. Returns False
-    ''' only when both calls throw.
+    ''' Returns True when the drive lists at least one folder or file. Returns False when it lists
+    ''' none, or when both calls throw.
     ''' </summary>
     Public Function TestForContent(ByVal driveLetter As String) As Boolean
         Dim MyDrive As New DirectoryInfo(driveLetter)
 
         Try
-            MyDrive.GetDirectories()
-            Return True
+            Return MyDrive.GetDirectories().Length > 0 OrElse MyDrive.GetFiles().Length > 0
         Catch ex As Exception
             Try
-                MyDrive.GetFiles()
-                Return True
+                Return MyDrive.GetFiles().Length > 0
             Catch ex2 As Exception
                 Return False
             End Try

@@ -118,9 +118,7 @@ Public Class HideTests
 
         Screen.DriveListBoxLock.Drive = "e:"
         Raise(Screen.DriveListBoxLock, "OnDropDownClosed")
-        Assert.Equal(2, Answers.Messages.Count)
-        Assert.StartsWith("This Is An Unrecognizable Drive Type.", Answers.Messages(0))
-        Assert.StartsWith("There Are No Folders Or Files On This Drive.", Answers.Messages(1))
+        Assert.StartsWith("This Is An Unrecognizable Drive Type.", Answers.Messages.Single())
         Assert.Equal("c:", Screen.DriveListBoxLock.Drive)
         Assert.Equal("c:\", Screen.lblPathDesc.Text)
         Assert.True(Screen.Enabled)
