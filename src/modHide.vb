@@ -287,7 +287,7 @@ RollBack:
             If File = "" Then
                 File = "{Folder Only}"
             End If
-            My.Computer.Registry.ClassesRoot.CreateSubKey("Draritra\Lock\" & NewFileId)
+            My.Computer.Registry.ClassesRoot.CreateSubKey("Draritra\Lock\" & NewFileId).Close()
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Draritra\Lock\" & NewFileId, "Folder", Folder)
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Draritra\Lock\" & NewFileId, "OrigAtt", OriginalAttributes)
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Draritra\Lock\" & NewFileId, "File", File)

@@ -68,6 +68,7 @@ Module modPreferances
             DelFromRun = True
 
         Catch ex As Exception
+            If SubKey IsNot Nothing Then SubKey.Close()
             MsgBox(ex.Message)
             DelFromRun = False
         End Try

@@ -65,6 +65,7 @@ Module modSync
                         ' Do Nothing:
                     End Select
                 Next
+                KeyToCollect.Close()
 
                 'Insert Into Table:
                 MainForm.HiddenTableAdapter.InsertHidden(CShort(HiddenQSID), HiddenFolder, HiddenFile, HiddenPassword, CShort(HiddenOrigAtt))
@@ -77,7 +78,8 @@ Module modSync
         End Try
 
 CloseRoot:
-        'Close Registry Key:
+        'Close Registry Keys:
+        If rk IsNot Nothing Then rk.Close()
         regRoot.Close()
 
     End Sub
