@@ -5,8 +5,8 @@ Imports Microsoft.Win32
 #End Region
 
 ''' <summary>
-''' Applies and stores skin choices and manages the Windows Run entry. An empty skin setting always
-''' means the default file in the application folder.
+''' Applies and stores skin choices, manages the Windows Run entry and reads back the application
+''' password. An empty skin setting always means the default file in the application folder.
 ''' </summary>
 Module modPreferances
 
