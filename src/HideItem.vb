@@ -3,7 +3,7 @@ Imports System.IO
 Public Class HideItem
 
     Private Declare Function GetDriveType Lib "kernel32" Alias "GetDriveTypeA" (ByVal nDrive As String) As Integer
-    Private Sub Lock_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HideItem_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Set appears of form lables and buttons
         On Error Resume Next
         ' Under Resume Next a failing assignment is skipped and loading goes on.
@@ -64,17 +64,16 @@ Public Class HideItem
         ' are any files on the selected drive before continuing
         On Error Resume Next
         Dim CurrentDrive As String
-        Dim Msg As Integer
+        Dim CurrentDriveType As Integer
         ' The first three characters of the Drive text are trimmed and given a backslash, e.g. "d:
         ' [DATA]" becomes "d:\". This is the root form GetDriveType expects.
         CurrentDrive = Strings.Left(DriveListBoxLock.Drive, 3)
         CurrentDrive = Microsoft.VisualBasic.Trim(CurrentDrive) & "\"
-        ' GetDriveType codes: 2 removable, 3 fixed, 4 remote, 6 RAM disk are accepted. 5 is
-        ' CD-ROM. 0 and 1 (unknown, no root) fall to Case Else.
-        Msg = GetDriveType(CurrentDrive)
-        Select Case Msg
-            Case 2, 3, 4, 6
-            Case 5  'CD-rom
+        ' GetDriveType returns the DriveType values; 0 and 1 (unknown, no root) fall to Case Else.
+        CurrentDriveType = GetDriveType(CurrentDrive)
+        Select Case CurrentDriveType
+            Case DriveType.Removable, DriveType.Fixed, DriveType.Network, DriveType.Ram
+            Case DriveType.CDRom
                 MsgBox("You Cannot Hide Folders Or Files On A CD-Rom Or DVD." & vbCrLf & vbCrLf & _
                        "Please Choose Another Drive.", MsgBoxStyle.Critical, "Invalid Drive:")
                 DriveListBoxLock.Drive = "C:"
@@ -118,7 +117,6 @@ Public Class HideItem
         BoxText = Strings.Left(DriveListBoxLock.Drive, 3)
         BoxText = Microsoft.VisualBasic.Trim(BoxText) & "\"
         DirListBoxLock.Path = BoxText
-        FileListBoxLock.Path = BoxText
         FileListBoxLock.Path = BoxText
         lblPathDesc.Text = BoxText
         lblFileDesc.Text = ""
