@@ -23,8 +23,7 @@ Module modInit
 
         My.Settings.LockedObjects = MainForm.HiddenTableAdapter.CountHidden
 
-        Dim CR As Integer = MainForm.HiddenTableAdapter.CountHidden
-        If CR = 0 Then
+        If MainForm.HiddenTableAdapter.CountHidden = 0 Then
             MainForm.ShowUnlocked.Visible = False
         Else
             MainForm.ShowUnlocked.Visible = True

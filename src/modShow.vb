@@ -132,7 +132,7 @@ Module modShow
 
         Reveal.DataGridViewShow.Visible = True
 
-        My.Settings.LockedObjects = CInt(MainForm.HiddenTableAdapter.CountHidden())
+        My.Settings.LockedObjects = MainForm.HiddenTableAdapter.CountHidden()
 
         If strFile = "{Folder Only}" Then
             MsgBox("The Folder " & strFolder & " Has Been Revealed.", vbInformation, "Operation Complete:")
@@ -159,7 +159,7 @@ EndofCode:
         Reveal.lblShow.Text = ""
 
         Dim lngHiddenObjects As Integer
-        lngHiddenObjects = CInt(MainForm.HiddenTableAdapter.CountHidden())
+        lngHiddenObjects = MainForm.HiddenTableAdapter.CountHidden()
 
         If lngHiddenObjects = 0 Then
             MainForm.ShowUnlocked.Visible = False
@@ -189,24 +189,19 @@ EndofCode:
 
         On Error Resume Next
 
-        Dim strOldName As String
-        Dim Old As String
         Dim original As String
-        Dim Numb As Short
+        Dim MaxLen As Short
         Dim Counter As Short
         Dim Encrypted As Short
 
-        strOldName = InputName
-
-        Old = strOldName
         original = ""
-        Numb = CShort(Len(Old))
-        For Counter = 1 To Numb
-            Encrypted = CShort(Asc(Mid(Old, Counter, 1)))
+        MaxLen = Len(InputName)
+        For Counter = 1 To MaxLen
+            Encrypted = Asc(Mid(InputName, Counter, 1))
             original = original & Chr(Encrypted - 100)
         Next
 
-        Return (original)
+        Return original
 
     End Function
 
