@@ -18,7 +18,7 @@ Module modPreferances
     Public Function AddToRun() As Boolean
         'This is needed to add QwikSecure to the Run Key in Windows
 
-        Dim BaseReg As Object = Registry.LocalMachine
+        Dim BaseReg As RegistryKey = Registry.LocalMachine
         Dim RegPath As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
         Dim RegKey As String = "QwikSecure"
         ' Built from the running assembly's folder and name, so a moved or renamed executable
@@ -28,7 +28,7 @@ Module modPreferances
 
         Try
             'Opening Key
-            SubKey = CType(BaseReg.OpenSubKey(RegPath, True), RegistryKey)
+            SubKey = BaseReg.OpenSubKey(RegPath, True)
 
             'Setting the value
             SubKey.SetValue(RegKey, RegVal)
@@ -50,15 +50,14 @@ Module modPreferances
     Public Function DelFromRun() As Boolean
         'This is needed to remove QwikSecure from the Run Key in Windows
 
-        Dim BaseReg As Object = Registry.LocalMachine
+        Dim BaseReg As RegistryKey = Registry.LocalMachine
         Dim RegPath As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
         Dim RegKey As String = "QwikSecure"
-        Dim RegVal As String = My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName & ".exe"
         Dim SubKey As RegistryKey
 
         Try
             'Opening Key
-            SubKey = CType(BaseReg.OpenSubKey(RegPath, True), RegistryKey)
+            SubKey = BaseReg.OpenSubKey(RegPath, True)
 
             'Deleting the value
             SubKey.DeleteValue(RegKey)

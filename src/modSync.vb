@@ -10,7 +10,7 @@ Module modSync
 
         'Get Registry Key:
         Dim rk As RegistryKey
-        Dim regRoot As Object = My.Computer.Registry.ClassesRoot
+        Dim regRoot As RegistryKey = My.Computer.Registry.ClassesRoot
         With regRoot
 
             Dim strKeyPath As String = "Draritra\Lock"
