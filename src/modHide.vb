@@ -193,8 +193,6 @@ RollBack:
             Return 2
         ElseIf UCase(Left(FolderName, 6)) = "C:\WIN" Then
             Return 2
-        ElseIf Left(FolderName, 6) = "C:\Win" Then
-            Return 2
         ElseIf UCase(Left(FolderName, 25)) = "C:\DOCUMENTS AND SETTINGS" Then
             Return 2
         ElseIf UCase(Left(FolderName, 16)) = "C:\PROGRAM FILES" Then
@@ -276,12 +274,12 @@ RollBack:
     End Function
 
     Private Function CreateRegKey(ByVal Folder As String, ByVal File As String, ByVal Pswd As String, _
-                        ByVal RowCount As Integer, ByVal OrigAtt As Integer) As Boolean
+                        ByVal FileId As Integer, ByVal OrigAtt As Integer) As Boolean
         Try
             Dim NewFileId As String
             Dim OriginalAttributes As String
 
-            NewFileId = CStr(RowCount)
+            NewFileId = CStr(FileId)
             OriginalAttributes = CStr(OrigAtt)
 
             If File = "" Then
