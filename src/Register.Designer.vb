@@ -32,7 +32,7 @@ Partial Class Register
         Me.Version = New System.Windows.Forms.Label
         Me.Copyright = New System.Windows.Forms.Label
         Me.ApplicationTitle = New System.Windows.Forms.Label
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
+        Me.LinkLabelPurchase = New System.Windows.Forms.LinkLabel
         Me.PanelLicense = New System.Windows.Forms.Panel
         Me.TextBoxLic5 = New System.Windows.Forms.TextBox
         Me.TextBoxLic4 = New System.Windows.Forms.TextBox
@@ -63,7 +63,7 @@ Partial Class Register
         Me.TableLayoutPanelReg.Controls.Add(Me.Version, 1, 2)
         Me.TableLayoutPanelReg.Controls.Add(Me.Copyright, 1, 3)
         Me.TableLayoutPanelReg.Controls.Add(Me.ApplicationTitle, 1, 1)
-        Me.TableLayoutPanelReg.Controls.Add(Me.LinkLabel1, 0, 1)
+        Me.TableLayoutPanelReg.Controls.Add(Me.LinkLabelPurchase, 0, 1)
         Me.TableLayoutPanelReg.Controls.Add(Me.PanelLicense, 0, 4)
         Me.TableLayoutPanelReg.Controls.Add(Me.SplitContainer1, 0, 2)
         Me.TableLayoutPanelReg.Location = New System.Drawing.Point(0, 0)
@@ -169,19 +169,19 @@ Partial Class Register
         Me.ApplicationTitle.Text = "QwikSecure File Protection System"
         Me.ApplicationTitle.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         '
-        'LinkLabel1
+        'LinkLabelPurchase
         '
-        Me.LinkLabel1.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.LinkLabel1.AutoSize = True
-        Me.LinkLabel1.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkLabel1.LinkColor = System.Drawing.Color.White
-        Me.LinkLabel1.Location = New System.Drawing.Point(8, 244)
-        Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(251, 18)
-        Me.LinkLabel1.TabIndex = 8
-        Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "Click Here To Purchase QwikSecure"
-        Me.ToolTipRegister.SetToolTip(Me.LinkLabel1, "Click Here TO Open The Registration Page" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "For QwikSecure On Our Web Site." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "http://www.vendor-site.example/qwiksecure_register.htm" & _
+        Me.LinkLabelPurchase.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.LinkLabelPurchase.AutoSize = True
+        Me.LinkLabelPurchase.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkLabelPurchase.LinkColor = System.Drawing.Color.White
+        Me.LinkLabelPurchase.Location = New System.Drawing.Point(8, 244)
+        Me.LinkLabelPurchase.Name = "LinkLabelPurchase"
+        Me.LinkLabelPurchase.Size = New System.Drawing.Size(251, 18)
+        Me.LinkLabelPurchase.TabIndex = 8
+        Me.LinkLabelPurchase.TabStop = True
+        Me.LinkLabelPurchase.Text = "Click Here To Purchase QwikSecure"
+        Me.ToolTipRegister.SetToolTip(Me.LinkLabelPurchase, "Click Here TO Open The Registration Page" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "For QwikSecure On Our Web Site." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "http://www.vendor-site.example/qwiksecure_register.htm" & _
                     "")
         '
         'PanelLicense
@@ -328,7 +328,7 @@ Partial Class Register
     Friend WithEvents Copyright As System.Windows.Forms.Label
     Friend WithEvents ButtonBack As System.Windows.Forms.Button
     Friend WithEvents lblRegister As System.Windows.Forms.Label
-    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabelPurchase As System.Windows.Forms.LinkLabel
     Friend WithEvents lblLicense As System.Windows.Forms.Label
     Friend WithEvents PanelLicense As System.Windows.Forms.Panel
     Friend WithEvents TextBoxLic2 As System.Windows.Forms.TextBox

@@ -102,7 +102,7 @@ Public Class Register
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkLabelPurchase_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelPurchase.LinkClicked
 
         ' Open the QwikSecure Purchase page in the users default browser.
         Shell("explorer " & My.Settings.PurchaseLink)

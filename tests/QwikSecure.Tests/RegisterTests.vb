@@ -22,7 +22,7 @@ Public Class RegisterTests
         Assert.Equal("", Settings.LicenseKey)
         Assert.Equal("Back", Screen.ButtonBack.Text)
 
-        ClickLink(Screen.LinkLabel1)
+        ClickLink(Screen.LinkLabelPurchase)
         Assert.Equal(Settings.PurchaseLink, Opened())
         Screen.ButtonBack.PerformClick()
         Assert.True(Forms.MainForm.Visible)
